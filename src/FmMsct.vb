@@ -23,7 +23,7 @@ Public Class FmMsct
         Me.Size = New Size(250, 150)
 
         '透過する色を決定（左上の画素の色を透過色とする）
-        Dim bmp As New Bitmap(crntDir + "\dat\" + MsctName)
+        Dim bmp As New Bitmap(IO.Path.Combine(crntDir, "dat", MsctName))
         ' The top-left pixel's colour becomes the transparent key, so that corner of the image
         ' must be background; BackColor is set to the same colour below so empty form area
         ' vanishes too.

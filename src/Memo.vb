@@ -30,8 +30,9 @@ Partial Public Class Memo
             Return
         End If
         Dim text As String
-        ' Line breaks become ";;" so each note stays one list item; ListtoText turns them back.
-        text = f.Text.Replace(vbCrLf, ";;")
+        ' Line breaks, CR LF or LF alone, become ";;" so each note stays one list item; ListtoText
+        ' turns them back.
+        text = f.Text.Replace(vbCrLf, ";;").Replace(vbLf, ";;")
         t.Items.Add(text)
         f.Clear()
 

@@ -225,9 +225,10 @@ Public Class YoteiWeek '週表示カレンダー
             ' The loop stops one short of the last grid row, so that row is never saved.
             For i As Integer = 0 To DgAll.Rows.Count - 2
                 str = DgAll.Rows(i).Cells(2).Value
-                richstr = str.Replace(ChrW(13) & ChrW(10), ";;")
+                richstr = str.Replace(ChrW(13) & ChrW(10), ";;").Replace(ChrW(10), ";;")
                 ' Fields are joined by the two literal characters "\n", not by a line break. Line
-                ' breaks inside the content become ";;", so each appointment takes one file line.
+                ' breaks inside the content, CR LF or LF alone, become ";;", so each appointment
+                ' takes one file line.
                 sw.WriteLine(DgAll.Rows(i).Cells(0).Value & "\n" & DgAll.Rows(i).Cells(1).Value & "\n" & richstr)
             Next
             sw.Close()
