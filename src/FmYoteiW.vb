@@ -39,6 +39,11 @@ Public Class FmYoteiW
         aYoteiW.SaveYotei()
     End Sub
 
+    Private Sub MonthCalendar1_DateChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateChanged
+        ' Mono does not repaint the day headers that aYoteiW renames for the picked date.
+        DgYoteiW.Invalidate()
+    End Sub
+
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         aYoteiW.CheckYotei()
         ' The check stays off while the 通知 window is up; its 確認 button turns it on again.
