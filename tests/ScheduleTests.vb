@@ -79,7 +79,6 @@ Public Class ScheduleTests
             .aYoteiW.SaveYotei()
         End With
         Assert.Equal(2, File.ReadAllLines("dat/yotei.txt").Length)
-        My.Forms.FmYoteiW = Nothing
         With Week(File.ReadAllText("dat/yotei.txt"))
             Assert.Equal({"2099/01/17 09:30|2099/01/17 09:30|a" & vbCrLf & "b" & vbCrLf,
                           "2099/01/19 01:00|2099/01/19 01:00|c" & vbCrLf}, RowsOf(.DgMastar))
