@@ -120,6 +120,7 @@ Public Class FmMsct
             FmYoteiW.Visible = False
             FmYoteiW.Close()
             FmKeikoku.Close()
+            NotifyIcon1.Visible = False
             Me.Close()
         End If
     End Sub

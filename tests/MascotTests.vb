@@ -29,6 +29,7 @@ Public Class MascotTests
         msct.menuEnd.PerformClick()
         Assert.True(yoteiW.IsDisposed)
         Assert.True(msct.IsDisposed)
+        Assert.False(msct.NotifyIcon1.Visible)
         Assert.Equal({"2099/01/17 09:30\n2099/01/17 09:30\nmeet;;"}, File.ReadAllLines("dat/yotei.txt"))
     End Sub
 End Class
