@@ -2,7 +2,9 @@ Public Class FmMsct
     '保存先となる"dat"フォルダが入るディレクトリのURLを記録
     Public crntDir As String = My.Computer.FileSystem.CurrentDirectory
     Public Rect As Rectangle = Screen.PrimaryScreen.WorkingArea
-    Public MsctName As String = ""
+    ' The shipped picture stands until LoadName reads a name from Icon.txt, so a missing or empty
+    ' Icon.txt still starts.
+    Public MsctName As String = "mascot.bmp"
 
     ''' <summary>
     ''' LoadName must run before the bitmap is built, because the image file name comes from

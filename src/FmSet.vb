@@ -92,8 +92,10 @@ Public Class FmSet
             '設定を保存してフォームを閉じる
             My.Settings.SetZenmen = CBool(SetCk1.Checked)
             My.Settings.SetMemoOn = CBool(SetCk2.Checked)
-            ' Int drops any fraction before storing, so the setting is always whole seconds.
-            My.Settings.SetMemoTime = CInt(Int(SetCmb1.SelectedItem))   '秒数は小数点以下変換しておく
+            ' The box's text counts, a typed value as well as a listed one. Int drops any fraction
+            ' before storing, so the setting is always whole seconds; text that gives no whole second
+            ' keeps the old setting.
+            If IsNumeric(SetCmb1.Text) AndAlso Int(SetCmb1.Text) > 0 Then My.Settings.SetMemoTime = CInt(Int(SetCmb1.Text)) '秒数は小数点以下変換しておく
             My.Settings.SetTask = CBool(SetCk3.Checked)
 
             ' The close button also stores where the mascot is now, so the next start position

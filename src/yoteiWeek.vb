@@ -89,12 +89,14 @@ Public Class YoteiWeek '週表示カレンダー
     End Sub
     Public Sub AddWeekYotei(sender As String, n As Boolean) '追加予定の記入
         Dim day As Date = MthClnder.SelectionStart
-        ' Only the current cell's day is checked, and it is compared with midnight today, so today
+        ' Every selected day cell is checked, and each is compared with midnight today, so today
         ' is accepted.
-        If day.AddDays(DgWeek.CurrentCell.ColumnIndex - 1) < System.DateTime.Today Then
-            MessageBox.Show("今日以降の日付を指定してください。")
-            Exit Sub
-        End If
+        For Each sCell As DataGridViewCell In DgWeek.SelectedCells
+            If sCell.ColumnIndex <> 0 AndAlso day.AddDays(sCell.ColumnIndex - 1) < System.DateTime.Today Then
+                MessageBox.Show("今日以降の日付を指定してください。")
+                Exit Sub
+            End If
+        Next
         Dim cCell As DataGridViewCell
         For Each cCell In DgWeek.SelectedCells '同じ値をセルに書く（選択時）
             If cCell.ColumnIndex <> 0 Then
@@ -217,10 +219,11 @@ Public Class YoteiWeek '週表示カレンダー
         dir = My.Computer.FileSystem.CurrentDirectory '書き込みディレクトリ
         Dim fName As String
         fName = dir & "\dat\yotei.txt" 'ファイル名指定
+        Dim sw As IO.StreamWriter = Nothing
         Try
             ' LoadYotei reads with the same system code page, and both must match for the text to
             ' round-trip.
-            Dim sw As IO.StreamWriter = New IO.StreamWriter(fName, False, System.Text.Encoding.Default)
+            sw = New IO.StreamWriter(fName, False, System.Text.Encoding.Default)
             Dim str, richstr As String
             ' The loop stops one short of the last grid row, so that row is never saved.
             For i As Integer = 0 To DgAll.Rows.Count - 2
@@ -231,9 +234,10 @@ Public Class YoteiWeek '週表示カレンダー
                 ' takes one file line.
                 sw.WriteLine(DgAll.Rows(i).Cells(0).Value & "\n" & DgAll.Rows(i).Cells(1).Value & "\n" & richstr)
             Next
-            sw.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "エラー2")
+        Finally
+            If sw IsNot Nothing Then sw.Close()
         End Try
     End Sub
     Public Sub LoadYotei() ' yoteiファイルを予定表へ読み出し
@@ -241,10 +245,11 @@ Public Class YoteiWeek '週表示カレンダー
         dir = My.Computer.FileSystem.CurrentDirectory 'ディレクトリ名
         Dim fName As String
         fName = dir & "\dat\yotei.txt" 'ファイル名指定
+        Dim sr As IO.StreamReader = Nothing
         Try
             Dim line As String
             Dim strArr() As String
-            Dim sr As IO.StreamReader = New IO.StreamReader(fName, System.Text.Encoding.Default)
+            sr = New IO.StreamReader(fName, System.Text.Encoding.Default)
             While True
                 line = sr.ReadLine() '行読み込み
                 If line Is Nothing Then
@@ -259,9 +264,10 @@ Public Class YoteiWeek '週表示カレンダー
                 strArr(2) = richStr.Replace(";;", vbNewLine)
                 EvDgAll.Rows.Add(strArr(0), strArr(1), strArr(2)) '予定DBへ文字列の受け渡し
             End While
-            sr.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "エラー1")
+        Finally
+            If sr IsNot Nothing Then sr.Close()
         End Try
     End Sub
     Public Sub ReadYotei() '予定表DBから週表へ書き込み

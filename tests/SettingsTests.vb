@@ -28,6 +28,13 @@ Public Class SettingsTests
         Assert.True(My.Forms.FmYoteiW.TimerMemo.Enabled)
         Assert.Equal(60000, My.Forms.FmYoteiW.TimerMemo.Interval)
         Assert.False(My.Forms.FmMsct.ShowInTaskbar)
+        ' A typed number of seconds is stored; an empty box or no whole second keeps it.
+        For Each typed In {"25", "", "0"}
+            My.Forms.FmSet.Show()
+            My.Forms.FmSet.SetCmb1.Text = typed
+            My.Forms.FmSet.btnOpend.PerformClick()
+        Next
+        Assert.Equal(25000, My.Forms.FmYoteiW.TimerMemo.Interval)
     End Sub
 
     <Fact>
