@@ -1,12 +1,12 @@
 Public Class FmKeikoku
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FmKeikoku_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Keeps the popup above other windows; with no control box, the confirm button is the only
         ' way to dismiss it.
         Me.TopMost = True
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKakunin.Click
+    Private Sub btnKakunin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKakunin.Click
 
 
         FmYoteiW.aYoteiW.EvDgKeikoku = DgKeikoku

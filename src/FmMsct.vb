@@ -10,7 +10,7 @@ Public Class FmMsct
     ''' LoadName must run before the bitmap is built, because the image file name comes from
     ''' MsctName.
     ''' </summary>
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FmMsct_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'LoadName(ファイル言い変えるなら参照)
         LoadName()
 
@@ -63,7 +63,7 @@ Public Class FmMsct
     End Sub
 #Region "フォーム移動"
     '■□■□ フォーム移動 ■□■□
-    Private Sub Form3_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub FmMsct_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         Dim x1 As Integer = Cursor.Position.X
         Dim y1 As Integer = Cursor.Position.Y
         '左クリックが押されていたら、フォーム移動
@@ -77,7 +77,7 @@ Public Class FmMsct
 #End Region
 #Region "メニュー"
     '■□■□メニュー処理■□■□
-    Private Sub 週間予定表ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu1.Click, menu2.Click, menuEnd.Click, menu3.Click
+    Private Sub menu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menu1.Click, menu2.Click, menuEnd.Click, menu3.Click
         '【すべてのメニューをリセットする】
         FmYoteiW.ControlBox = False
         FmYoteiW.MaximizeBox = False
@@ -128,7 +128,7 @@ Public Class FmMsct
     End Sub
 #End Region
 #Region "メモリマス"
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMemoNext.Click, btnMemoRet.Click
+    Private Sub btnMemo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMemoNext.Click, btnMemoRet.Click
         If sender Is btnMemoNext Then
         ElseIf sender Is btnMemoRet Then
             ' Back takes 2 off MemoNo while Next changes nothing here; both then share the

@@ -85,7 +85,7 @@ Public Class FmSet
         End Try
     End Sub
 
-    Private Sub btnMemoEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpend.Click, btnLocation.Click, btnSetPic.Click
+    Private Sub btnSet_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpend.Click, btnLocation.Click, btnSetPic.Click
 
         If sender Is btnOpend Then
 
