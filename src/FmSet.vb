@@ -90,13 +90,13 @@ Public Class FmSet
         If sender Is btnOpend Then
 
             '設定を保存してフォームを閉じる
-            My.Settings.SetZenmen = CBool(SetCk1.Checked)
-            My.Settings.SetMemoOn = CBool(SetCk2.Checked)
+            My.Settings.SetZenmen = SetCk1.Checked
+            My.Settings.SetMemoOn = SetCk2.Checked
             ' The box's text counts, a typed value as well as a listed one. Int drops any fraction
             ' before storing, so the setting is always whole seconds; text that gives no whole second
             ' keeps the old setting.
             If IsNumeric(SetCmb1.Text) AndAlso Int(SetCmb1.Text) > 0 Then My.Settings.SetMemoTime = CInt(Int(SetCmb1.Text)) '秒数は小数点以下変換しておく
-            My.Settings.SetTask = CBool(SetCk3.Checked)
+            My.Settings.SetTask = SetCk3.Checked
 
             ' The close button also stores where the mascot is now, so the next start position
             ' follows it.
@@ -142,19 +142,19 @@ Public Class FmSet
         MaxWidhtPixel = Screen.PrimaryScreen.Bounds.Width
 
         'マスコットの表示設定
-        FmMsct.ShowInTaskbar = CBool(My.Settings.SetTask)                     'タスクバーに表示するか
-        FmMsct.TopMost = CBool(My.Settings.SetZenmen)                         '常に前面で表示するか
+        FmMsct.ShowInTaskbar = My.Settings.SetTask                   'タスクバーに表示するか
+        FmMsct.TopMost = My.Settings.SetZenmen                       '常に前面で表示するか
 
         '起動座標の設定
         FmMsct.Top = CInt(My.Settings.SetTop)
         FmMsct.Left = CInt(My.Settings.SetLeft)
 
         'メモの設定？はじめはメモが起動時に全部表示していたため、その設定が必要そうだったが？結局使うのかな？
-        If CBool(My.Settings.SetMemoOn) = True Then
+        If My.Settings.SetMemoOn = True Then
             '時間の管理
             FmYoteiW.TimerMemo.Enabled = True
             ' Interval is in milliseconds, so a saved 30 seconds becomes 30000.
-            FmYoteiW.TimerMemo.Interval = CInt(My.Settings.SetMemoTime * 1000)                '秒数の設定
+            FmYoteiW.TimerMemo.Interval = My.Settings.SetMemoTime * 1000                '秒数の設定
             'コントロールの表示
             FmMsct.txtShowMemo.Visible = True
             FmMsct.btnMemoNext.Visible = True

@@ -176,8 +176,8 @@ Public Class YoteiWeek '週表示カレンダー
             Dim k As Integer = 0 '初期値
             ' Column 0 holds the times, so column c is StartDay plus c - 1 days and row r is r ×
             ' 30 minutes after midnight. For example, column 3, row 19 is the third day at 09:30.
-            tDay = StartDay.AddDays(Int(cCell.ColumnIndex - 1)) '日付算出（該当日付セル位置）
-            idTime = tTime.AddMinutes(Int(cCell.RowIndex * 30)) '時刻算出（該当時刻行位置）
+            tDay = StartDay.AddDays(cCell.ColumnIndex - 1) '日付算出（該当日付セル位置）
+            idTime = tTime.AddMinutes(cCell.RowIndex * 30) '時刻算出（該当時刻行位置）
             ' The key takes the form "yyyy/MM/dd HH:mm". The time text from idTime is placed
             ' inside the format pattern, and its digits pass through unchanged.
             str = tDay.ToString("yyyy/MM/dd" & idTime.ToString(" HH:mm")) '書き込み用日付＆時刻
