@@ -178,13 +178,11 @@ Public Class YoteiWeek '週表示カレンダー
             ' 30 minutes after midnight. For example, column 3, row 19 is the third day at 09:30.
             tDay = StartDay.AddDays(cCell.ColumnIndex - 1) '日付算出（該当日付セル位置）
             idTime = tTime.AddMinutes(cCell.RowIndex * 30) '時刻算出（該当時刻行位置）
-            ' The key takes the form "yyyy/MM/dd HH:mm". The time text from idTime is placed
-            ' inside the format pattern, and its digits pass through unchanged.
-            str = tDay.ToString("yyyy/MM/dd" & idTime.ToString(" HH:mm")) '書き込み用日付＆時刻
+            ' The key takes the form "yyyy/MM/dd HH:mm".
+            str = tDay.ToString("yyyy/MM/dd") & idTime.ToString(" HH:mm") '書き込み用日付＆時刻
             ' With i True, only a non-empty day cell is written. With i False, a day cell removes
             ' the DgAll row that has its key. An empty cell with i True is left alone.
-            If Not (cCell.ColumnIndex = 0 OrElse
-        Not (cCell.Value <> "" And i)) Then
+            If cCell.ColumnIndex <> 0 AndAlso (cCell.Value <> "" And i) Then
                 For j As Integer = 0 To DgAll.Rows.Count - 1
                     If DgAll.Rows(j).Cells(0).Value = str Then
                         DgAll.Rows(j).Cells(0).Value = str
