@@ -7,15 +7,15 @@ Public Class ListSaveLoad
     ''' This overwrites memo.txt with one item per line, in the same system code page that Load
     ''' reads.
     ''' </summary>
-    Public Sub Save(sender As ListBox)
+    Public Sub Save(list As ListBox)
         Dim dir As String
         dir = My.Computer.FileSystem.CurrentDirectory '書き込みディレクトリ
         Dim fName As String
         fName = dir & "\dat\memo.txt" 'ファイル名指定
         Try
             Dim sw As StreamWriter = New StreamWriter(fName, False, System.Text.Encoding.Default)
-            For i As Integer = 0 To sender.Items.Count - 1
-                sw.WriteLine(sender.Items(i))
+            For i As Integer = 0 To list.Items.Count - 1
+                sw.WriteLine(list.Items(i))
             Next
             sw.Close()
         Catch ex As Exception
@@ -26,7 +26,7 @@ Public Class ListSaveLoad
     ''' <summary>
     ''' Lines are added to whatever the list already holds, and blank lines are skipped.
     ''' </summary>
-    Public Sub Load(sender As ListBox)
+    Public Sub Load(list As ListBox)
         Dim dir As String
         dir = My.Computer.FileSystem.CurrentDirectory 'ディレクトリ名
         Dim fName As String
@@ -40,7 +40,7 @@ Public Class ListSaveLoad
                     Exit While
                 Else
                     If line <> "" Then
-                        sender.Items.Add(line)
+                        list.Items.Add(line)
                     End If
                 End If
             End While

@@ -87,7 +87,7 @@ Public Class YoteiWeek '週表示カレンダー
             Column.SortMode = DataGridViewColumnSortMode.Automatic
         Next
     End Sub
-    Public Sub AddWeekYotei(sender As String, n As Boolean) '追加予定の記入
+    Public Sub AddWeekYotei(yotei As String, append As Boolean) '追加予定の記入
         Dim day As Date = MthClnder.SelectionStart
         ' Every selected day cell is checked, and each is compared with midnight today, so today
         ' is accepted.
@@ -101,11 +101,11 @@ Public Class YoteiWeek '週表示カレンダー
         For Each cCell In DgWeek.SelectedCells '同じ値をセルに書く（選択時）
             If cCell.ColumnIndex <> 0 Then
                 ' True appends the text plus a line break; False replaces the cell.
-                If n = True Then
-                    cCell.Value &= sender & Environment.NewLine
+                If append = True Then
+                    cCell.Value &= yotei & Environment.NewLine
                 End If
-                If n = False Then
-                    cCell.Value = sender
+                If append = False Then
+                    cCell.Value = yotei
                 End If
             End If
         Next
@@ -166,7 +166,7 @@ Public Class YoteiWeek '週表示カレンダー
     Private Sub btn_InputYotei(sender As Object, e As EventArgs) Handles DgWeek.DoubleClick '予定の入力DBクリック
         InputYotei()
     End Sub
-    Public Sub WriteYotei(ByVal i As Boolean) '予定の書き込み
+    Public Sub WriteYotei(ByVal add As Boolean) '予定の書き込み
         Dim tTime As DateTime = System.DateTime.Today '書き込み用今日の時刻
         Dim tDay As DateTime
         Dim idTime As DateTime = tTime '初期値
@@ -180,9 +180,9 @@ Public Class YoteiWeek '週表示カレンダー
             idTime = tTime.AddMinutes(cCell.RowIndex * 30) '時刻算出（該当時刻行位置）
             ' The key takes the form "yyyy/MM/dd HH:mm".
             str = tDay.ToString("yyyy/MM/dd") & idTime.ToString(" HH:mm") '書き込み用日付＆時刻
-            ' With i True, only a non-empty day cell is written. With i False, a day cell removes
-            ' the DgAll row that has its key. An empty cell with i True is left alone.
-            If cCell.ColumnIndex <> 0 AndAlso (cCell.Value <> "" And i) Then
+            ' With add True, only a non-empty day cell is written. With add False, a day cell
+            ' removes the DgAll row that has its key. An empty cell with add True is left alone.
+            If cCell.ColumnIndex <> 0 AndAlso (cCell.Value <> "" And add) Then
                 For j As Integer = 0 To DgAll.Rows.Count - 1
                     If DgAll.Rows(j).Cells(0).Value = str Then
                         DgAll.Rows(j).Cells(0).Value = str
@@ -197,7 +197,7 @@ Public Class YoteiWeek '週表示カレンダー
                         End If
                     End If
                 Next
-            ElseIf cCell.ColumnIndex <> 0 AndAlso i = False Then
+            ElseIf cCell.ColumnIndex <> 0 AndAlso add = False Then
                 For j As Integer = 0 To DgAll.Rows.Count - 1
                     If DgAll.Rows(j).Cells(0).Value = str Then
                         DgAll.Rows.RemoveAt(j)
@@ -291,22 +291,22 @@ Public Class YoteiWeek '週表示カレンダー
             Next
         Next
     End Sub
-    Public Sub LoadKinjitu(ByVal e As TextBox) ' 今日の予定
-        e.Text = "" '表示クリア
+    Public Sub LoadKinjitu(ByVal txtBox As TextBox) ' 今日の予定
+        txtBox.Text = "" '表示クリア
         If DgAll.Rows.Count = 0 Then
-            e.Text = "予定は一件もありません。"
+            txtBox.Text = "予定は一件もありません。"
         End If
         For index As Integer = 0 To DgAll.Rows.Count - 1
             If DgAll.Rows(index).Cells(0).Value = "" Then
                 Exit Sub
             End If
-            e.Text &= "設定時刻：" & DgAll.Rows(index).Cells(0).Value & vbNewLine & DgAll.Rows(index).Cells(2).Value & vbNewLine & vbNewLine
+            txtBox.Text &= "設定時刻：" & DgAll.Rows(index).Cells(0).Value & vbNewLine & DgAll.Rows(index).Cells(2).Value & vbNewLine & vbNewLine
         Next
     End Sub
-    Public Sub LoadEnchou(ByVal e As TextBox) '予定表・所定時刻と通知時刻の差異を確認
-        e.Text = ""
+    Public Sub LoadEnchou(ByVal txtBox As TextBox) '予定表・所定時刻と通知時刻の差異を確認
+        txtBox.Text = ""
         If DgAll.Rows.Count = 0 Then
-            e.Text = "予定は一件もありません。"
+            txtBox.Text = "予定は一件もありません。"
         End If
         For index As Integer = 0 To DgAll.Rows.Count - 1
             If DgAll.Rows(index).Cells(0).Value = "" Then
@@ -315,7 +315,7 @@ Public Class YoteiWeek '週表示カレンダー
             ' Columns 0 and 1 are written equal and differ only after SyouninYotei postpones a
             ' row, so this lists postponed items.
             If DgAll.Rows(index).Cells(0).Value <> DgAll.Rows(index).Cells(1).Value Then
-                e.Text &=
+                txtBox.Text &=
                  "設定時刻：" & DgAll.Rows(index).Cells(0).Value & vbNewLine &
                  "通知時刻：" & DgAll.Rows(index).Cells(1).Value & vbNewLine &
                  DgAll.Rows(index).Cells(2).Value & vbNewLine & vbNewLine
